@@ -333,10 +333,5 @@ Public Enum AllowAction
 
 #End Region
 
-#Region "IgnoreSpanInit Structure"
-
-
-#End Region
-
 End Namespace
 End Namespace
